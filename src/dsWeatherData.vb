@@ -1,0 +1,3 @@
+Partial Class dsWeatherData
+
+End Class

@@ -1,0 +1,8 @@
+Imports System.ComponentModel
+Imports System.Data.OleDb
+
+
+Partial Public Class frmEnviroMonitor
+    Inherits System.Windows.Forms.Form
+
+End Class
