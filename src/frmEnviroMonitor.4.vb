@@ -20,7 +20,7 @@ Partial Public Class frmEnviroMonitor
         startTime = DateTime.Now
 #Region "check the command"
         Select Case menmCommand
-            Case command.mg, command.tr
+            Case command.dtreq, command.dtset, command.keystroke
                 tmrTimeOut.Enabled = False
                 ' The reply is discarded, but the buffer must still be emptied so the next reply
                 ' does not start with this one's text.
@@ -176,7 +176,7 @@ Partial Public Class frmEnviroMonitor
                 menmCommand = command.none
                 Me.pgbID.Value = 0
 
-            Case command.sp
+            Case command.snap
                 tmrTimeOut.Enabled = False
                 Dim strData As String = msbRes.ToString()
                 Me.txtLogData.Text = "【" & startTime.ToString("yyyy/MM/dd,HH:mm:ss") & "】" & vbCrLf & strData
@@ -355,8 +355,8 @@ Partial Public Class frmEnviroMonitor
                         Next
 
                         Try
-                            ' dtm, model and serial form the lookup key used by FindBy... below. A
-                            ' repeated time from the same device makes Rows.Add throw. That skips
+                            ' dtm is the table's key, used by FindBydtm below. A
+                            ' repeated time makes Rows.Add throw. That skips
                             ' the graph update, but the text fields below still refresh.
                             Dim dtWeatherData_1 As dsWeatherData.dtWeatherDataRow = DirectCast(DsWeatherData1.dtWeatherData.NewRow(), dsWeatherData.dtWeatherDataRow)
                             With dtWeatherData_1
@@ -407,7 +407,7 @@ Partial Public Class frmEnviroMonitor
                             Dim rows() As System.Data.DataRow
                             rows = (From row In DsWeatherData1.dtWeatherData Where row.dtm = dtmInfo Select row).ToArray()
                             Array.ForEach(rows, Sub(row As dsWeatherData.dtWeatherDataRow)
-                                                    Dim rowChrg = DsWeatherData1.dtWeatherData.FindBydtmkestrelmodelkestrelserial(CType(row.dtm, DateTime), CStr(row.kestrelmodel), CStr(row.kestrelserial))
+                                                    Dim rowChrg = DsWeatherData1.dtWeatherData.FindBydtm(CType(row.dtm, DateTime))
                                                 End Sub)
 
                             Try

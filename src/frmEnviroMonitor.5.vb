@@ -671,18 +671,18 @@ Partial Public Class frmEnviroMonitor
     Private Function SendCmd(ByVal enmCommand As command, ByVal strParm As String) As Boolean
 
         Dim strSend As String = ""
-        ' Default reply timeout is 1800 ms; only startlogging waits longer (5000 ms).
+        ' Default reply timeout is 1800 ms; only download waits longer (5000 ms).
         Dim intTimeOut As Integer = 1800
         Dim sec As Integer
         Select Case enmCommand
             Case command.id
                 strSend = "I?"
 
-            Case command.pressureset
+            Case command.snap
                 strSend = "S"
                 mbolWaitDummyPrompt = True
 
-            Case command.dataget
+            Case command.dtreq
                 strSend = "D?"
 
 
@@ -696,12 +696,12 @@ Partial Public Class frmEnviroMonitor
                 sec = CInt(ts.TotalSeconds)
                 strSend = ControlChars.Cr & "D" & sec.ToString()
 
-            Case command.startlogging
+            Case command.download
                 strSend = "B"
                 mbolWaitDummyPrompt = True
                 intTimeOut = 5000
 
-            Case command.stoplogging
+            Case command.keystroke
                 strSend = "*" & strParm
 
             ' Unlisted commands return False before the port is touched, and nothing is logged.

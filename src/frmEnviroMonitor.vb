@@ -1,5 +1,4 @@
 Imports System.Data.OleDb
-Imports EnviroMonitor.frmEnviroMonitor.clsDataCurrent
 Imports System.Collections.Generic
 Imports System.ComponentModel
 Imports System.Runtime.InteropServices
