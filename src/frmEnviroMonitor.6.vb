@@ -399,7 +399,9 @@ Private Sub AutoSave()
                     System.IO.Directory.CreateDirectory(My.Settings.ExtraFolderShapShot)
                 End If
                 ' A fixed file name, so each save overwrites the previous snapshot.
-                wBmp.Save(My.Settings.ExtraFolderShapShot & "\" & My.Application.Info.AssemblyName & ".png", Imaging.ImageFormat.Png)
+                Using fs As New FileStream(My.Settings.ExtraFolderShapShot & "\" & My.Application.Info.AssemblyName & ".png", FileMode.Create)
+                    wBmp.Save(fs, Imaging.ImageFormat.Png)
+                End Using
             Catch ex As Exception
 
             End Try

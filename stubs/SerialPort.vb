@@ -144,7 +144,12 @@ Namespace Global.System.IO.Ports
                             mqueIn.Enqueue(buf(i))
                         Next
                     End SyncLock
-                    RaiseEvent DataReceived(Me, New SerialDataReceivedEventArgs(SerialData.Chars))
+                    ' Raised again while the handler takes some but not all of what is waiting.
+                    Dim waiting As Integer
+                    Do
+                        waiting = BytesToRead
+                        RaiseEvent DataReceived(Me, New SerialDataReceivedEventArgs(SerialData.Chars))
+                    Loop While BytesToRead > 0 AndAlso BytesToRead < waiting
                 Loop
             Catch ex As IOException
             Finally

@@ -40,12 +40,15 @@ Friend Module Ui
         t.Start()
     End Sub
 
-    ''' <summary>Closes the next message box and hands back its text.</summary>
-    Function NextMessage() As Func(Of String)
+    ''' <summary>
+    ''' Answers the next message box with the button of the given result and hands back its text.
+    ''' </summary>
+    Function NextMessage(Optional ByVal answer As DialogResult = DialogResult.OK) As Func(Of String)
         Dim text As String = Nothing
         OnForm("MessageBoxForm", Sub(f)
-                                     text = String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & CStr(Field(f, "msgbox_text"))
-                                     f.Close()
+                                     text = CStr(Field(f, "msgbox_text"))
+                                     Dim b As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = answer.ToString())
+                                     If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                  End Sub)
         Return Function() text
     End Function
@@ -56,6 +59,42 @@ Friend Module Ui
 
     Sub SetField(ByVal o As Object, ByVal name As String, ByVal value As Object)
         o.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(o, value)
+    End Sub
+
+    Function CallPrivate(ByVal o As Object, ByVal name As String, ParamArray args As Object()) As Object
+        Return o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, args)
+    End Function
+
+    ReadOnly Property Settings As Global.EnviroMonitor.My.MySettings
+        Get
+            Return Global.EnviroMonitor.My.MySettings.Default
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Puts every setting back to its default, with the store folder a new empty folder of the
+    ''' test's own; returns that folder.
+    ''' </summary>
+    Function FreshSettings() As String
+        Settings.Reset()
+        Settings.IsUpgraded = True
+        Dim store As String = IO.Path.Combine(IO.Path.GetTempPath(), "em-test-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(store)
+        Settings.RootFolder = store
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "/.mono/registry/CurrentUser/software/microsoft/windows/currentversion/run")
+        Return store
+    End Function
+
+    ''' <summary>The lines of the main window's log list.</summary>
+    Function LogLines(ByVal frm As frmEnviroMonitor) As String()
+        Return frm.lstLog.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray()
+    End Function
+
+    ''' <summary>Chooses the port and presses 通信, then waits for the meter to be identified.</summary>
+    Sub Connect(ByVal frm As frmEnviroMonitor, ByVal dev As Device, Optional ByVal model As String = "K4500")
+        frm.cmbPortName.SelectedItem = dev.Link
+        frm.chkPortOpen.Checked = True
+        Assert.True(WaitFor(Function() frm.lblModel.Text = model), frm.lblModel.Text)
     End Sub
 
     ''' <summary>
@@ -70,3 +109,36 @@ Friend Module Ui
     End Function
 
 End Module
+
+''' <summary>
+''' A stand-in device (stubs/Meter or stubs/Gps) that socat puts on a pseudo-terminal at Link, a
+''' name the program's port list shows.
+''' </summary>
+Friend Class Device
+    Implements IDisposable
+
+    Public ReadOnly Link As String
+    Private ReadOnly mProc As Process
+
+    Public Sub New(ByVal link As String, ByVal program As String, ByVal args As String)
+        Me.Link = link
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.Directory.Exists(IO.Path.Combine(dir, "stubs", program))
+            dir = IO.Path.GetDirectoryName(dir.TrimEnd("/"c))
+        Loop
+        Dim exe As String = IO.Path.Combine(dir, "stubs", program, "bin", "Debug", "net48", program & ".exe")
+        mProc = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & link & " ""EXEC:mono " & exe & " " & args & """") With {.UseShellExecute = False})
+        Assert.True(WaitFor(Function() IO.File.Exists(link), 10000))
+    End Sub
+
+    ''' <summary>Sends a signal (STOP, CONT) to the stand-in program, as to a device that stops answering.</summary>
+    Public Sub Signal(ByVal sig As String)
+        Process.Start("pkill", "-" & sig & " -P " & mProc.Id.ToString()).WaitForExit()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Signal("CONT")
+        Signal("TERM")
+        If Not mProc.WaitForExit(3000) Then mProc.Kill()
+    End Sub
+End Class
