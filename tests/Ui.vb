@@ -24,12 +24,21 @@ Friend Module Ui
         WaitFor(Function() False, ms)
     End Sub
 
+    Private ReadOnly mWatchers As New List(Of Timer)
+
+    ''' <summary>Stops every OnForm and NextMessage that has not acted yet.</summary>
+    Sub StopWatching()
+        mWatchers.ForEach(Sub(t) t.Stop())
+        mWatchers.Clear()
+    End Sub
+
     ''' <summary>
     ''' Once a form whose type name is name is open (a modal dialog or message box), runs act on it
     ''' from a timer, which also ticks inside the dialog's own message loop.
     ''' </summary>
     Sub OnForm(ByVal name As String, ByVal act As Action(Of Form))
         Dim t As New Timer With {.Interval = 100}
+        mWatchers.Add(t)
         AddHandler t.Tick, Sub()
                                Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = name AndAlso x.Visible)
                                If f IsNot Nothing Then
@@ -101,6 +110,7 @@ Friend Module Ui
     ''' Opens the main window as the program does and clicks the startup dialog's button.
     ''' </summary>
     Function StartMain() As frmEnviroMonitor
+        StopWatching()
         Dim frm As New frmEnviroMonitor
         OnForm("frmTorvoRix", Sub(d) CType(d, frmTorvoRix).btnBoot.PerformClick())
         frm.Show()
