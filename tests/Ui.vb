@@ -132,6 +132,7 @@ Friend Class Device
 
     Public Sub New(ByVal link As String, ByVal program As String, ByVal args As String)
         Me.Link = link
+        IO.File.Delete(link)
         Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
         Do Until IO.Directory.Exists(IO.Path.Combine(dir, "stubs", program))
             dir = IO.Path.GetDirectoryName(dir.TrimEnd("/"c))
