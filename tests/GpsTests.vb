@@ -49,7 +49,7 @@ Public Class GpsTests
                 Assert.Equal("PT:1 NOS:08", frm.txtGPSsat.Text)
                 Assert.Equal(Color.Lime, frm.txtGPSsat.ForeColor)
                 Assert.Equal(Color.Lime, frm.txtGPSdt.ForeColor)
-                Assert.StartsWith("N  35.4", frm.txtGPSlat.Text.Replace("35.5", "35.4"))
+                Assert.Matches("^N  35\.(49|50)\d{4}$", frm.txtGPSlat.Text)
                 Assert.StartsWith("W 000.2", frm.txtGPSlon.Text)
                 Assert.Matches("^4\d\.\d m$", frm.txtGPSalt.Text)
                 Assert.StartsWith("$GPGGA, ", frm.lblGPGGA.Text)

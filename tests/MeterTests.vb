@@ -13,7 +13,6 @@ Public Class MeterTests
     Public Sub ConnectOpensTheChosenPortAndRemembersIt()
         FreshSettings()
         File.Delete("/dev/ttyUSB19")
-        File.WriteAllText("/tmp/em-missing-target", "")
         Process.Start("ln", "-sf /nonexistent/port /dev/ttyUSB19").WaitForExit()
         Using dev As New Device(Port, "Meter", "K4500")
             Dim frm As frmEnviroMonitor = StartMain()
