@@ -394,7 +394,10 @@ Private Sub AutoSave()
 
             Try
                 wBmp = New Bitmap(pnlMain.Width, pnlMain.Height)
-                Call pnlMain.DrawToBitmap(wBmp, New Rectangle(0, 0, pnlMain.Width, pnlMain.Height))
+                ' Copied from the screen: Mono's DrawToBitmap draws no child controls.
+                Using g As Graphics = Graphics.FromImage(wBmp)
+                    g.CopyFromScreen(pnlMain.PointToScreen(Point.Empty), Point.Empty, pnlMain.Size)
+                End Using
                 If (System.IO.Directory.Exists(My.Settings.ExtraFolderShapShot)) = False Then
                     System.IO.Directory.CreateDirectory(My.Settings.ExtraFolderShapShot)
                 End If

@@ -253,8 +253,16 @@ Public Class MeterTests
                 Dim png As String = Path.Combine(store, "img", "EnviroMonitor.png")
                 Dim json As String = Path.Combine(store, "data", "EnviroMonitor_K4500.json")
                 Assert.True(WaitFor(Function() File.Exists(png) AndAlso File.Exists(json) AndAlso File.ReadAllText(json).Contains("""TP"""), 70000))
-                Using img As Image = Image.FromFile(png)
+                Using img As New Bitmap(png)
                     Assert.Equal(frm.pnlMain.Width, img.Width)
+                    ' The value boxes and their numbers bring many colours; the bare panel is one.
+                    Dim colours As New HashSet(Of Integer)
+                    For x As Integer = 0 To img.Width - 1 Step 3
+                        For y As Integer = 0 To img.Height - 1 Step 3
+                            colours.Add(img.GetPixel(x, y).ToArgb())
+                        Next
+                    Next
+                    Assert.True(colours.Count > 8, colours.Count & " colours")
                 End Using
                 Dim text As String = File.ReadAllText(json)
                 Assert.StartsWith("{" & vbCrLf & """K"":""K4500"",", text)
