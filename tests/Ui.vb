@@ -85,6 +85,7 @@ Friend Module Ui
     ''' test's own; returns that folder.
     ''' </summary>
     Function FreshSettings() As String
+        Dim loaded As Object = Settings.ComPort ' Mono's Reset resets only the values already loaded
         Settings.Reset()
         Settings.IsUpgraded = True
         Dim store As String = IO.Path.Combine(IO.Path.GetTempPath(), "em-test-" & Guid.NewGuid().ToString("N"))
