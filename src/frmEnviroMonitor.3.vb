@@ -487,9 +487,9 @@ Partial Public Class frmEnviroMonitor
         Dim j As Integer
 
 
-        Do While True
-            ' The one-second wait bounds how long cancellation can go unnoticed when no data
-            ' arrives.
+        Do Until bgwRecv.CancellationPending
+            ' Cancellation is checked on every pass; the one-second wait bounds how long it can
+            ' go unnoticed when no data arrives.
             If evtRecv.WaitOne(1000) = False Then
                 If bgwRecv.CancellationPending Then
 

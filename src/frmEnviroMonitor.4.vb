@@ -234,13 +234,14 @@ Partial Public Class frmEnviroMonitor
                     Dim filename As String = "em_" & mFilePriFix_t.model & "_" & mFilePriFix_t.serialno & "_" & dtmInfo.ToString("yyyyMMdd") & ".csv"
                     If (System.IO.Directory.Exists(mstrStorePath & "\data") = False) Then
                         Try
-                            ' A failure here is ignored. The write below then fails, and that
-                            ' exception is swallowed too.
+                            ' A failure here is ignored. The write below then fails, and the
+                            ' status says so.
                             System.IO.Directory.CreateDirectory(mstrStorePath & "\data")
                         Catch ex As Exception
 
                         End Try
                     End If
+                    Dim strInfo As String = "リアルタイムデータ保存中。"
                     Try
                         ' The title and unit header is written only when the file is new. It is
                         ' empty if the reply had no DT or S line.
@@ -255,10 +256,10 @@ Partial Public Class frmEnviroMonitor
                             End Using
                         End Using
                     Catch ex As Exception
-
+                        strInfo = "リアルタイムデータを保存できません。"
                     End Try
 
-                    SetInfo("リアルタイムデータ保存中。" & vbCrLf & "ファイル名：【 " & filename & " 】 ", False)
+                    SetInfo(strInfo & vbCrLf & "ファイル名：【 " & filename & " 】 ", False)
                     Me.mstrCsvTitle = lineData(1).Split(",")
                     Me.mstrCsvUnit = lineData(2).Replace("?C", "℃").Replace("?F", "ﾟF").Replace("m?", "㎥").Split(",")
                     Me.mstrCsvValue = lineData(3).Split(",")
@@ -543,6 +544,7 @@ Partial Public Class frmEnviroMonitor
 
                     End Try
                 End If
+                Dim strResult As String = "読み出し完了"
                 Try
                     ' FileMode.Create replaces an earlier file from the same device with the same
                     ' start and end times.
@@ -554,10 +556,10 @@ Partial Public Class frmEnviroMonitor
                         End Using
                     End Using
                 Catch ex As Exception
-
+                    strResult = "読み出しデータを保存できません"
                 End Try
 
-                Me.txtDownload.Text = "【読み出し完了　" & DateTime.Now.ToString("yyyy/MM/dd HH:mm:ss") & "】" & vbCrLf & "機種=" & mFilePriFix_t.model & "    シリアル番号=" & mFilePriFix_t.serialno & vbCrLf & "データ記録期間：" & dtStart.ToString("yyyy/MM/dd HH:mm:ss") & " ～ " & dtEnd.ToString("yyyy/MM/dd HH:mm:ss") & vbCrLf & "保存フォルダ　：" & mstrStorePath & "\data\" & vbCrLf & "ファイル名　　：" & filename
+                Me.txtDownload.Text = "【" & strResult & "　" & DateTime.Now.ToString("yyyy/MM/dd HH:mm:ss") & "】" & vbCrLf & "機種=" & mFilePriFix_t.model & "    シリアル番号=" & mFilePriFix_t.serialno & vbCrLf & "データ記録期間：" & dtStart.ToString("yyyy/MM/dd HH:mm:ss") & " ～ " & dtEnd.ToString("yyyy/MM/dd HH:mm:ss") & vbCrLf & "保存フォルダ　：" & mstrStorePath & "\data\" & vbCrLf & "ファイル名　　：" & filename
                 Me.btnDownload.Enabled = True
                 ' The maximum changed for the download at 130 is put back to the poll interval.
                 Me.pgbData.Maximum = mintPollInterval

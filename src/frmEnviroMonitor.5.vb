@@ -739,6 +739,7 @@ Partial Public Class frmEnviroMonitor
         Dim frm As New frmTorvoRix(1, mbolUser)
 
         frm.ShowDialog(Me)
+        frm.Dispose()
 
 
     End Sub

@@ -60,9 +60,9 @@ Partial Public Class frmEnviroMonitor
         Dim wstrBuff As String
         Dim wintCnt As Integer = 0
 
-        ' WaitOne times out every 1000 ms so that cancellation is still checked when no data
-        ' arrives.
-        Do While (1 = 1)
+        ' Cancellation is checked on every pass; WaitOne times out every 1000 ms so that it is
+        ' still checked when no data arrives.
+        Do Until (bgwGPS.CancellationPending)
             'キューの中が空っぽのときはここでイベントが発生するまで停止する
             If (evtRecvGPS.WaitOne(1000) = False) Then
                 If (bgwGPS.CancellationPending) Then
@@ -71,6 +71,9 @@ Partial Public Class frmEnviroMonitor
                     Continue Do
                 End If
             Else
+                ' Reset comes before draining. A sentence queued while draining sets the event
+                ' again and is picked up on the next pass.
+                evtRecvGPS.Reset()
                 'キューを空っぽにする
                 wstrBuff = ""
                 ' Only the newest queued sentence survives the drain; older ones are dropped, so
@@ -80,9 +83,6 @@ Partial Public Class frmEnviroMonitor
                 Loop
 
                 bgwGPS.ReportProgress(wintCnt, wstrBuff)
-                ' Resetting after the report makes the next wait block until new data is
-                ' signalled.
-                evtRecvGPS.Reset()
             End If
 
         Loop
@@ -133,9 +133,8 @@ Partial Public Class frmEnviroMonitor
                             mGPSLong = wstrAry(4) '経度
                             mGPSLong2 = wstrAry(5)    'E,W
 
-                            ' CDec throws on an empty field, so a sentence without a fix quality
-                            ' skips all of the display updates below.
-                            mGPSFlag = CType(CDec(wstrAry(6)), Integer)   'Feature
+                            ' An empty fix quality, as before the first fix, counts as 0 (invalid).
+                            mGPSFlag = CType(If(wstrAry(6) = "", 0D, CDec(wstrAry(6))), Integer)   'Feature
                             '0: Fix state is invalid
                             '1: Standard Positioning Service
                             '2: Differential Positioning Service
@@ -145,8 +144,9 @@ Partial Public Class frmEnviroMonitor
                             mGPSAlti = wstrAry(9)   '標高－平均海面
                             ' Only the first six characters, hhmmss, are parsed; the date part is
                             ' taken from the current date. For example, "013045.00" becomes
-                            ' 01:30:45, which is shown as 10:30:45 after adding 9 hours.
-                            If DateTime.TryParseExact((wstrAry(1).Substring(0, 2) + wstrAry(1).Substring(2, 2) + wstrAry(1).Substring(4, 2)), "HHmmss", Nothing, Globalization.DateTimeStyles.None, mGPSdtm) = True Then
+                            ' 01:30:45, which is shown as 10:30:45 after adding 9 hours. A shorter
+                            ' or empty time shows "----".
+                            If wstrAry(1).Length >= 6 AndAlso DateTime.TryParseExact((wstrAry(1).Substring(0, 2) + wstrAry(1).Substring(2, 2) + wstrAry(1).Substring(4, 2)), "HHmmss", Nothing, Globalization.DateTimeStyles.None, mGPSdtm) = True Then
                                 mGPSdtm = mGPSdtm.AddHours(9) 'JST
                                 txtGPSdt.Text = mGPSdtm.ToString("HH:mm:ss")
                             Else
@@ -319,6 +319,7 @@ Partial Public Class frmEnviroMonitor
         Dim wfrm As New frmSystemSettings
 
         wfrm.ShowDialog(Me)
+        wfrm.Dispose()
 
         Call SetWindDirUnit()
 
@@ -390,7 +391,7 @@ Partial Public Class frmEnviroMonitor
 Private Sub AutoSave()
 
         If My.Settings.IsAutoSaveImg <> 0 Then
-            Dim wBmp As Bitmap
+            Dim wBmp As Bitmap = Nothing
 
             Try
                 wBmp = New Bitmap(pnlMain.Width, pnlMain.Height)
@@ -407,6 +408,8 @@ Private Sub AutoSave()
                 End Using
             Catch ex As Exception
 
+            Finally
+                If wBmp IsNot Nothing Then wBmp.Dispose()
             End Try
 
         End If

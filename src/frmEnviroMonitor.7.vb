@@ -206,6 +206,7 @@ Partial Public Class frmEnviroMonitor
         Next ii
         'Draw circle.
         g.DrawEllipse(Pens.Gray, 0, 0, WD_RADIUS2, WD_RADIUS2)
+        brshFrom.Dispose() : brshTo.Dispose() : penBorder.Dispose() : fntLabel.Dispose()
     End Sub
 
 
@@ -214,11 +215,13 @@ Partial Public Class frmEnviroMonitor
     End Sub
 
     Private Sub btnMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMap.Click
-        ' The map form is created once and reused on later clicks.
+        ' The map form is created once and reused on later clicks. It is shown only when hidden.
         If mfrmMap Is Nothing Then
             mfrmMap = New frmMaps
         End If
-        mfrmMap.Show(Me)
+        If mfrmMap.Visible = False Then
+            mfrmMap.Show(Me)
+        End If
 
     End Sub
     Private Sub ShowTrendGraph(ByVal strID As String)

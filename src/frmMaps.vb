@@ -70,6 +70,8 @@ Public Class frmMaps
     End Sub
 
     Private Sub WebBrowser1_Navigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles WebBrowser1.Navigated
+        ' A page whose body is not parsed yet, or a failed navigation, has nothing to size to.
+        If WebBrowser1.Document Is Nothing OrElse WebBrowser1.Document.Body Is Nothing Then Exit Sub
         Debug.Print(CStr(WebBrowser1.Document.Body.ClientRectangle.Width))
         ' Sizes the browser to the body of the page just loaded.
         WebBrowser1.Width = WebBrowser1.Document.Body.ScrollRectangle.Width

@@ -1,8 +1,8 @@
 Public NotInheritable Class frmPritatia
 
     Private Sub frmPritatia_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Every close is cancelled whatever the reason, so Close never shuts this form.
-        e.Cancel = True
+        ' Only user closes are cancelled; shutdown and application exit still close this form.
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
     End Sub
 
 #Region " アセンブリ属性の設定に使用"

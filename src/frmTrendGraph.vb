@@ -170,7 +170,7 @@ Public Class frmTrendGraph
             mWd.lvAV.SubItems.Add("m/s")
             mWd.lvAF.SubItems.Add("風量")
             mWd.lvAF.SubItems.Add("---")
-            mWd.lvAF.SubItems.Add("㎡/min")
+            mWd.lvAF.SubItems.Add("㎥/min")
             ' 4200 lists air velocity and airflow instead of wind speed. Model numbers not named
             ' here list neither.
             Select Case intModelNo
@@ -333,6 +333,15 @@ Public Class frmTrendGraph
                     mWd.lvTWL.SubItems.Add("---")
                     mWd.lvTWL.SubItems.Add("W/㎡")
             End Select
+            ' An element that got this model's name, value and unit drops the previous model's,
+            ' so the list shows the new names and does not grow.
+            For Each lv As ListViewItem In {mWd.lvWS, mWd.lvCW, mWd.lvHW, mWd.lvAV, mWd.lvAF, mWd.lvMG, mWd.lvTR, mWd.lvTP, mWd.lvWC,
+                                            mWd.lvRH, mWd.lvEV, mWd.lvCT, mWd.lvHR, mWd.lvHI, mWd.lvDP, mWd.lvWB, mWd.lvBP, mWd.lvAL,
+                                            mWd.lvDA, mWd.lvAP, mWd.lvAD, mWd.lvRA, mWd.lvGT, mWd.lvMRT, mWd.lvNWB, mWd.lvWBGT, mWd.lvTWL}
+                Do While lv.SubItems.Count > 4
+                    lv.SubItems.RemoveAt(1)
+                Loop
+            Next
         End If
     End Sub
     ''' <summary>

@@ -58,9 +58,9 @@ Public Class GpsTests
 
                 gps.Signal("STOP")
                 Pump(1500)
-                Dim shown As String = frm.txtGPSdt.Text & frm.txtGPSlat.Text & frm.txtGPSsat.Text
-                CallPrivate(frm, "parseGps", "$GPGGA,010203.00,1000.0000,S,01000.0000,E,,03,0.9,12.0,M,,M,,*00")
-                Assert.Equal(shown, frm.txtGPSdt.Text & frm.txtGPSlat.Text & frm.txtGPSsat.Text)
+                CallPrivate(frm, "parseGps", "$GPGGA,,1000.0000,S,01000.0000,E,,03,0.9,12.0,M,,M,,*00")
+                Assert.Equal("---- S  10.000000 PT:0 NOS:03", frm.txtGPSdt.Text & " " & frm.txtGPSlat.Text & " " & frm.txtGPSsat.Text)
+                Assert.Equal(Color.Yellow, frm.txtGPSlat.ForeColor)
             Finally
                 frm.Close()
             End Try
@@ -83,6 +83,10 @@ Public Class GpsTests
                 Assert.Equal(table.Count, points.Count)
                 Assert.Equal(CDbl(table(0).az), points(0).XValue)
                 Assert.Equal(CDbl(table(0).angle), points(0).YValues(0))
+
+                ' The receiver keeps sending; the worker still stops when asked to.
+                frm.bgwGPS.CancelAsync()
+                Assert.True(WaitFor(Function() Not frm.bgwGPS.IsBusy, 5000))
             Finally
                 frm.Close()
             End Try

@@ -100,6 +100,12 @@ Public Class MeterTests
                 Assert.True(WaitFor(Function() table.Count >= seen + 2))
                 Assert.All(table.AsEnumerable().Skip(seen), Sub(r) Assert.Equal(0, r.dtm.Second Mod 5))
                 Assert.True(LogLines(frm).Length <= 20)
+
+                ' The day's file cannot be written: the status says so.
+                Assert.Contains("保存中", frm.lblInfo.Text)
+                File.Delete(Path.Combine(store, "data", name))
+                Directory.CreateDirectory(Path.Combine(store, "data", name))
+                Assert.True(WaitFor(Function() frm.lblInfo.Text.Contains("保存できません")), frm.lblInfo.Text)
             Finally
                 frm.Close()
             End Try
@@ -189,6 +195,14 @@ Public Class MeterTests
                 Assert.True(records.Length >= 32)
                 Dim seen As Integer = frm.DsWeatherData1.dtWeatherData.Count
                 Assert.True(WaitFor(Function() frm.DsWeatherData1.dtWeatherData.Count > seen))
+
+                ' The data folder cannot be written: the panel says the records were not saved.
+                Directory.Delete(Path.Combine(store, "data"), True)
+                IO.File.WriteAllText(Path.Combine(store, "data"), "")
+                answered = NextMessage(DialogResult.Yes)
+                frm.btnDownload.PerformClick()
+                Assert.True(WaitFor(Function() frm.txtDownload.Text.Contains("保存できません"), 20000), frm.txtDownload.Text)
+                Assert.DoesNotContain("読み出し完了", frm.txtDownload.Text)
             Finally
                 frm.Close()
             End Try
