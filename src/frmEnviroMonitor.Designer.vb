@@ -221,7 +221,7 @@ Partial Class frmEnviroMonitor
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 646)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.ShowItemToolTips = True
-        Me.StatusStrip1.Size = New System.Drawing.Size(1008, WD_RADIUS)
+        Me.StatusStrip1.Size = New System.Drawing.Size(1008, 40)
         Me.StatusStrip1.TabIndex = 3
         Me.StatusStrip1.Text = "StatusStrip1"
         '
@@ -233,7 +233,7 @@ Partial Class frmEnviroMonitor
                     Or System.Windows.Forms.ToolStripStatusLabelBorderSides.Bottom), System.Windows.Forms.ToolStripStatusLabelBorderSides)
         Me.lblDateTime.BorderStyle = System.Windows.Forms.Border3DStyle.Sunken
         Me.lblDateTime.Name = "lblDateTime"
-        Me.lblDateTime.Size = New System.Drawing.Size(WD_RADIUS2, 35)
+        Me.lblDateTime.Size = New System.Drawing.Size(80, 35)
         Me.lblDateTime.Text = "yyyy/MM/dd"
         Me.lblDateTime.ToolTipText = "PC's date and time"
         '
@@ -245,7 +245,7 @@ Partial Class frmEnviroMonitor
                     Or System.Windows.Forms.ToolStripStatusLabelBorderSides.Bottom), System.Windows.Forms.ToolStripStatusLabelBorderSides)
         Me.lblRecvTimeOut.BorderStyle = System.Windows.Forms.Border3DStyle.Sunken
         Me.lblRecvTimeOut.Name = "lblRecvTimeOut"
-        Me.lblRecvTimeOut.Size = New System.Drawing.Size(WD_RADIUS2, 35)
+        Me.lblRecvTimeOut.Size = New System.Drawing.Size(80, 35)
         Me.lblRecvTimeOut.Text = "HH:mm:ss"
         Me.lblRecvTimeOut.Visible = False
         '
@@ -406,7 +406,7 @@ Partial Class frmEnviroMonitor
         '
         Me.pgbID.Location = New System.Drawing.Point(901, 378)
         Me.pgbID.Name = "pgbID"
-        Me.pgbID.Size = New System.Drawing.Size(100, LIMITEDMIN)
+        Me.pgbID.Size = New System.Drawing.Size(100, 10)
         Me.pgbID.TabIndex = 9
         '
         'pgbData
@@ -416,7 +416,7 @@ Partial Class frmEnviroMonitor
         Me.pgbData.Size = New System.Drawing.Size(998, 12)
         Me.pgbData.Step = 1
         Me.pgbData.Style = System.Windows.Forms.ProgressBarStyle.Continuous
-        Me.pgbData.TabIndex = LIMITEDMIN
+        Me.pgbData.TabIndex = 10
         Me.ToolTip1.SetToolTip(Me.pgbData, "wait")
         '
         'txtData
@@ -427,7 +427,7 @@ Partial Class frmEnviroMonitor
         Me.txtData.Name = "txtData"
         Me.txtData.ReadOnly = True
         Me.txtData.Size = New System.Drawing.Size(163, 268)
-        Me.txtData.TabIndex = LIMITEDMIN
+        Me.txtData.TabIndex = 10
         '
         'btnAdjustClock
         '
@@ -526,7 +526,7 @@ Partial Class frmEnviroMonitor
         Me.lblTips.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
         Me.lblTips.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblTips.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.lblTips.Location = New System.Drawing.Point(LIMITEDMIN, 0)
+        Me.lblTips.Location = New System.Drawing.Point(10, 0)
         Me.lblTips.Name = "lblTips"
         Me.lblTips.Size = New System.Drawing.Size(980, 60)
         Me.lblTips.TabIndex = 32
@@ -549,7 +549,7 @@ Partial Class frmEnviroMonitor
         '
         Me.btnTrendGraph.Location = New System.Drawing.Point(252, 437)
         Me.btnTrendGraph.Name = "btnTrendGraph"
-        Me.btnTrendGraph.Size = New System.Drawing.Size(90, WD_RADIUS)
+        Me.btnTrendGraph.Size = New System.Drawing.Size(90, 40)
         Me.btnTrendGraph.TabIndex = 30
         Me.btnTrendGraph.Text = "トレンドグラフ"
         Me.btnTrendGraph.UseVisualStyleBackColor = True
@@ -592,9 +592,9 @@ Partial Class frmEnviroMonitor
         '
         Me.lblWd.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblWd.ForeColor = System.Drawing.Color.White
-        Me.lblWd.Location = New System.Drawing.Point(LIMITEDMIN, 466)
+        Me.lblWd.Location = New System.Drawing.Point(10, 466)
         Me.lblWd.Name = "lblWd"
-        Me.lblWd.Size = New System.Drawing.Size(WD_RADIUS2, 55)
+        Me.lblWd.Size = New System.Drawing.Size(80, 55)
         Me.lblWd.TabIndex = 29
         Me.lblWd.Text = "方位" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(真北)"
         Me.lblWd.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -647,7 +647,7 @@ Partial Class frmEnviroMonitor
         Me.txtGPSalt.Location = New System.Drawing.Point(553, 11)
         Me.txtGPSalt.Name = "txtGPSalt"
         Me.txtGPSalt.ReadOnly = True
-        Me.txtGPSalt.Size = New System.Drawing.Size(WD_RADIUS2, 19)
+        Me.txtGPSalt.Size = New System.Drawing.Size(80, 19)
         Me.txtGPSalt.TabIndex = 24
         Me.txtGPSalt.TabStop = False
         Me.txtGPSalt.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -748,7 +748,7 @@ Partial Class frmEnviroMonitor
         Me.txtGPSdt.Location = New System.Drawing.Point(215, 11)
         Me.txtGPSdt.Name = "txtGPSdt"
         Me.txtGPSdt.ReadOnly = True
-        Me.txtGPSdt.Size = New System.Drawing.Size(WD_RADIUS2, 19)
+        Me.txtGPSdt.Size = New System.Drawing.Size(80, 19)
         Me.txtGPSdt.TabIndex = 25
         Me.txtGPSdt.TabStop = False
         Me.txtGPSdt.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1074,7 +1074,7 @@ Partial Class frmEnviroMonitor
         Me.txtTWL.Name = "txtTWL"
         Me.txtTWL.ReadOnly = True
         Me.txtTWL.Size = New System.Drawing.Size(150, 55)
-        Me.txtTWL.TabIndex = LIMITEDMIN
+        Me.txtTWL.TabIndex = 10
         Me.txtTWL.TabStop = False
         Me.txtTWL.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1098,7 +1098,7 @@ Partial Class frmEnviroMonitor
         Me.txtWBGT.Name = "txtWBGT"
         Me.txtWBGT.ReadOnly = True
         Me.txtWBGT.Size = New System.Drawing.Size(150, 55)
-        Me.txtWBGT.TabIndex = LIMITEDMIN
+        Me.txtWBGT.TabIndex = 10
         Me.txtWBGT.TabStop = False
         Me.txtWBGT.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1122,7 +1122,7 @@ Partial Class frmEnviroMonitor
         Me.txtHR.Name = "txtHR"
         Me.txtHR.ReadOnly = True
         Me.txtHR.Size = New System.Drawing.Size(150, 55)
-        Me.txtHR.TabIndex = LIMITEDMIN
+        Me.txtHR.TabIndex = 10
         Me.txtHR.TabStop = False
         Me.txtHR.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1146,7 +1146,7 @@ Partial Class frmEnviroMonitor
         Me.txtHI.Name = "txtHI"
         Me.txtHI.ReadOnly = True
         Me.txtHI.Size = New System.Drawing.Size(150, 55)
-        Me.txtHI.TabIndex = LIMITEDMIN
+        Me.txtHI.TabIndex = 10
         Me.txtHI.TabStop = False
         Me.txtHI.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1170,7 +1170,7 @@ Partial Class frmEnviroMonitor
         Me.txtWC.Name = "txtWC"
         Me.txtWC.ReadOnly = True
         Me.txtWC.Size = New System.Drawing.Size(150, 55)
-        Me.txtWC.TabIndex = LIMITEDMIN
+        Me.txtWC.TabIndex = 10
         Me.txtWC.TabStop = False
         Me.txtWC.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1194,7 +1194,7 @@ Partial Class frmEnviroMonitor
         Me.txtWB.Name = "txtWB"
         Me.txtWB.ReadOnly = True
         Me.txtWB.Size = New System.Drawing.Size(150, 55)
-        Me.txtWB.TabIndex = LIMITEDMIN
+        Me.txtWB.TabIndex = 10
         Me.txtWB.TabStop = False
         Me.txtWB.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1218,7 +1218,7 @@ Partial Class frmEnviroMonitor
         Me.txtDP.Name = "txtDP"
         Me.txtDP.ReadOnly = True
         Me.txtDP.Size = New System.Drawing.Size(150, 55)
-        Me.txtDP.TabIndex = LIMITEDMIN
+        Me.txtDP.TabIndex = 10
         Me.txtDP.TabStop = False
         Me.txtDP.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1242,7 +1242,7 @@ Partial Class frmEnviroMonitor
         Me.txtRH.Name = "txtRH"
         Me.txtRH.ReadOnly = True
         Me.txtRH.Size = New System.Drawing.Size(150, 55)
-        Me.txtRH.TabIndex = LIMITEDMIN
+        Me.txtRH.TabIndex = 10
         Me.txtRH.TabStop = False
         Me.txtRH.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1320,9 +1320,9 @@ Partial Class frmEnviroMonitor
         '
         Me.lblWS.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblWS.ForeColor = System.Drawing.Color.White
-        Me.lblWS.Location = New System.Drawing.Point(LIMITEDMIN, 13)
+        Me.lblWS.Location = New System.Drawing.Point(10, 13)
         Me.lblWS.Name = "lblWS"
-        Me.lblWS.Size = New System.Drawing.Size(WD_RADIUS2, 55)
+        Me.lblWS.Size = New System.Drawing.Size(80, 55)
         Me.lblWS.TabIndex = 3
         Me.lblWS.Text = "風速"
         Me.lblWS.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1410,9 +1410,9 @@ Partial Class frmEnviroMonitor
         '
         Me.lblAF.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblAF.ForeColor = System.Drawing.Color.White
-        Me.lblAF.Location = New System.Drawing.Point(LIMITEDMIN, 74)
+        Me.lblAF.Location = New System.Drawing.Point(10, 74)
         Me.lblAF.Name = "lblAF"
-        Me.lblAF.Size = New System.Drawing.Size(WD_RADIUS2, 55)
+        Me.lblAF.Size = New System.Drawing.Size(80, 55)
         Me.lblAF.TabIndex = 0
         Me.lblAF.Text = "風量"
         Me.lblAF.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1434,9 +1434,9 @@ Partial Class frmEnviroMonitor
         '
         Me.lblHW.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblHW.ForeColor = System.Drawing.Color.White
-        Me.lblHW.Location = New System.Drawing.Point(LIMITEDMIN, 379)
+        Me.lblHW.Location = New System.Drawing.Point(10, 379)
         Me.lblHW.Name = "lblHW"
-        Me.lblHW.Size = New System.Drawing.Size(WD_RADIUS2, 55)
+        Me.lblHW.Size = New System.Drawing.Size(80, 55)
         Me.lblHW.TabIndex = 0
         Me.lblHW.Text = "対向" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "風速"
         Me.lblHW.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1458,9 +1458,9 @@ Partial Class frmEnviroMonitor
         '
         Me.lblCW.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCW.ForeColor = System.Drawing.Color.White
-        Me.lblCW.Location = New System.Drawing.Point(LIMITEDMIN, 318)
+        Me.lblCW.Location = New System.Drawing.Point(10, 318)
         Me.lblCW.Name = "lblCW"
-        Me.lblCW.Size = New System.Drawing.Size(WD_RADIUS2, 55)
+        Me.lblCW.Size = New System.Drawing.Size(80, 55)
         Me.lblCW.TabIndex = 0
         Me.lblCW.Text = "直交" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "風速"
         Me.lblCW.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1482,9 +1482,9 @@ Partial Class frmEnviroMonitor
         '
         Me.lblMG.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblMG.ForeColor = System.Drawing.Color.White
-        Me.lblMG.Location = New System.Drawing.Point(LIMITEDMIN, 257)
+        Me.lblMG.Location = New System.Drawing.Point(10, 257)
         Me.lblMG.Name = "lblMG"
-        Me.lblMG.Size = New System.Drawing.Size(WD_RADIUS2, 55)
+        Me.lblMG.Size = New System.Drawing.Size(80, 55)
         Me.lblMG.TabIndex = 0
         Me.lblMG.Text = "方位" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(磁北)"
         Me.lblMG.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1506,9 +1506,9 @@ Partial Class frmEnviroMonitor
         '
         Me.lblTR.Font = New System.Drawing.Font("MS UI Gothic", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblTR.ForeColor = System.Drawing.Color.White
-        Me.lblTR.Location = New System.Drawing.Point(LIMITEDMIN, 196)
+        Me.lblTR.Location = New System.Drawing.Point(10, 196)
         Me.lblTR.Name = "lblTR"
-        Me.lblTR.Size = New System.Drawing.Size(WD_RADIUS2, 55)
+        Me.lblTR.Size = New System.Drawing.Size(80, 55)
         Me.lblTR.TabIndex = 0
         Me.lblTR.Text = "方位" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(真北)"
         Me.lblTR.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1700,7 +1700,7 @@ Partial Class frmEnviroMonitor
         Me.Label11.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label11.Location = New System.Drawing.Point(4, 185)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(WD_RADIUS, 36)
+        Me.Label11.Size = New System.Drawing.Size(40, 36)
         Me.Label11.TabIndex = 20
         Me.Label11.Text = "スナップ" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "ショット" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "データ"
         '

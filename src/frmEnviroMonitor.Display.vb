@@ -836,9 +836,9 @@ Partial Public Class frmEnviroMonitor
         lblTips.Top = -lblTips.Height
         lblTips.Visible = True
         tmrTips.Tag = 0
-        ' Tips timer runs at LIMITEDMIN while the startup dialog is modal. Afterwards it is
+        ' Tips timer runs at 10 ms while the startup dialog is modal. Afterwards it is
         ' restarted with Tag 1 and a 5000 ms interval.
-        tmrTips.Interval = LIMITEDMIN
+        tmrTips.Interval = 10
         tmrTips.Enabled = True
 
         Dim frm As New frmTorvoRix(0, mbolUser)

@@ -116,7 +116,7 @@ Partial Public Class frmEnviroMonitor
                 Me.lblModel.Enabled = True
                 Me.lblModel.BackColor = Color.Green
                 Me.lblIssVer.Text = mFilePriFix_t.raw_ver
-                If (mFilePriFix_t.raw_ver.Length > LIMITEDMIN) Then
+                If (mFilePriFix_t.raw_ver.Length > 10) Then
                     Me.lblIssVer.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
                 Else
                     Me.lblIssVer.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

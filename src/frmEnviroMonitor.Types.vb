@@ -2,7 +2,7 @@ Partial Public Class frmEnviroMonitor
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Used as the millisecond tick interval for the slide-out phase of the tip label.
+    ''' Minutes an unregistered start may run before the program ends.
     ''' </summary>
     Private Const LIMITEDMIN As Integer = 10 '表示用保存値
 
@@ -370,7 +370,7 @@ Partial Public Class frmEnviroMonitor
                 ' interval.
                 tmrTips.Enabled = False
                 tmrTips.Tag = 2
-                tmrTips.Interval = LIMITEDMIN
+                tmrTips.Interval = 10
                 tmrTips.Enabled = True
             Case 2
                 ' The label leaves at Top = -Height, fully above the visible area, and only then
