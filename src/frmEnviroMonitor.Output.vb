@@ -194,11 +194,11 @@ Partial Public Class frmEnviroMonitor
             wd = ii * 22.5 - 90.0
             size_text = g.MeasureString(strN, fntLabel)
             F_width = size_text.Width
-            ' Labels sit 40 px (half of WD_RADIUS2) plus half the text width out from the circle
-            ' centre at (40, 40), so changing WD_RADIUS2 also means changing these literals.
+            ' Labels sit WD_RADIUS plus half the text width out from the circle centre at
+            ' (WD_RADIUS, WD_RADIUS).
             loc_text = New Point( _
-                CInt(Math.Cos(wd / 180 * Math.PI) * (40.0F + F_width / 2.0F) + 40.0), _
-                CInt(Math.Sin(wd / 180 * Math.PI) * (40.0F + F_width / 2.0F) + 40.0) _
+                CInt(Math.Cos(wd / 180 * Math.PI) * (WD_RADIUS + F_width / 2.0F) + WD_RADIUS), _
+                CInt(Math.Sin(wd / 180 * Math.PI) * (WD_RADIUS + F_width / 2.0F) + WD_RADIUS) _
                 )
             ' The text is drawn in a square whose side is the text width, centred on loc_text.
             g.DrawString(strN, fntLabel, Brushes.White, New RectangleF(loc_text.X - F_width / 2.0F, loc_text.Y - F_width / 2.0F, F_width, F_width))
