@@ -19,7 +19,7 @@ Partial Public Class frmEnviroMonitor
     ''' </summary>
     Private Sub frmEnviroMonitor_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim strKeys As String
-        If CInt(cmbAutoPoll.SelectedIndex) = 0 Then
+        If cmbAutoPoll.SelectedIndex = 0 Then
             strKeys = ""
             Select Case e.KeyCode
                 Case Keys.W
@@ -285,13 +285,13 @@ Partial Public Class frmEnviroMonitor
                     ' Below 15 the bar blanks on even seconds. Below 30 it blanks one second in
                     ' three.
                     Case Is < 15
-                        If CInt(dtmNow.Second Mod 2) = 0 Then
+                        If dtmNow.Second Mod 2 = 0 Then
                             pgbBattery.Value = 0
                         Else
                             pgbBattery.Value = mFilePriFix_t.bat
                         End If
                     Case Is < 30
-                        If CInt(dtmNow.Second Mod 3) = 0 Then
+                        If dtmNow.Second Mod 3 = 0 Then
                             pgbBattery.Value = 0
                         Else
                             pgbBattery.Value = mFilePriFix_t.bat
@@ -324,11 +324,11 @@ Partial Public Class frmEnviroMonitor
                 End If
             End If
 
-            If CInt(dtmNow.Second) = 2 Then
+            If dtmNow.Second = 2 Then
                 AutoSave()
             End If
 
-            If CInt(dtmNow.Second) = 30 Then
+            If dtmNow.Second = 30 Then
                 mfrmMap.UpdatePosition(mGPSLat_deg & "," & mGPSLong_deg)
             End If
 
@@ -391,7 +391,7 @@ Partial Public Class frmEnviroMonitor
                             SendCmd(command.dtreq, "")
                             ' Auto-adjust arms a clock set only in minute 31, so it fires at most
                             ' once an hour.
-                            If My.Settings.IsAutoAdjustKestrel = 1 AndAlso CInt(dtmNow.Minute) = 31 Then
+                            If My.Settings.IsAutoAdjustKestrel = 1 AndAlso dtmNow.Minute = 31 Then
                                 mintDtSetHook = 1
                             End If
                         ElseIf dtmNow.Second = (45 + mintPollIntervalCmd) Then
@@ -434,7 +434,6 @@ Partial Public Class frmEnviroMonitor
     Private Sub SerialPort1_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Dim iRead As Integer
         Dim sbRecv As New StringBuilder
-        Dim strMsg As String = ""
         Dim bin(1024) As Char
 
         Try
@@ -501,7 +500,6 @@ Partial Public Class frmEnviroMonitor
             ' is picked up on the next pass.
             evtRecv.Reset()
             Do While 0 < mqueRecv.Count
-                sbRes = New StringBuilder
                 SyncLock micRecv.SyncRoot
                     sbRes = mqueRecv.Dequeue
                 End SyncLock
@@ -543,9 +541,7 @@ Partial Public Class frmEnviroMonitor
     Private Sub bgwRecv_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwRecv.ProgressChanged
         Dim strRes As String = ""
         Dim intProgress As Integer
-        Dim dtmNow As DateTime
 
-        dtmNow = Date.Now
         intProgress = 0
         If 0 < mqueRecvText.Count Then
             Do While 0 < mqueRecvText.Count

@@ -50,7 +50,6 @@ Partial Public Class frmEnviroMonitor
 
         '方位
         sngIndex = Int(((sngAngle - 11.25 + 360) Mod 360) / 22.5) + 1
-        sngIndex = Int(sngIndex)
         ' VB Mod keeps the sign of the dividend, so angles far enough below zero give a negative
         ' index and fall out here as "".
         If sngIndex < 0 OrElse sngIndex > 16 Then

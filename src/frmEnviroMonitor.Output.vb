@@ -13,7 +13,6 @@ Partial Public Class frmEnviroMonitor
             ' Title, unit and value are matched by index. If the three lengths differ, nothing is
             ' queued and an empty string is returned.
             If mstrCsvTitle.Count = mstrCsvUnit.Count AndAlso mstrCsvTitle.Count = mstrCsvValue.Count Then
-                Dim sb As New StringBuilder()
                 Dim strL As String = ""
                 For cnt As Integer = 0 To mstrCsvTitle.Count - 1
                     strL = mstrCsvTitle(cnt).Trim()
@@ -136,7 +135,6 @@ Partial Public Class frmEnviroMonitor
         Dim g As Graphics = e.Graphics
         Dim brshFrom As New SolidBrush(Color.Black)
         Dim brshTo As New SolidBrush(Color.Crimson)
-        Dim penBorder As New Pen(Color.White, 5.0F)
         Dim fntLabel As New Font("MS ゴシック", 8.0F)
         Dim strN As String
         Dim F As Single
@@ -148,9 +146,9 @@ Partial Public Class frmEnviroMonitor
         ' Setting 1 draws TR, and any other value draws MG. mData must be set before the box
         ' paints.
         If My.Settings.WindDirPic = 1 Then
-            F = CSng(mData.sngTR)
+            F = mData.sngTR
         Else
-            F = CSng(mData.sngMG)
+            F = mData.sngMG
         End If
 
         ' Centres the circle in the box. For example, a width of 120 gives an offset of (120 - 80)
@@ -206,7 +204,7 @@ Partial Public Class frmEnviroMonitor
         Next ii
         'Draw circle.
         g.DrawEllipse(Pens.Gray, 0, 0, WD_RADIUS2, WD_RADIUS2)
-        brshFrom.Dispose() : brshTo.Dispose() : penBorder.Dispose() : fntLabel.Dispose()
+        brshFrom.Dispose() : brshTo.Dispose() : fntLabel.Dispose()
     End Sub
 
 
@@ -239,20 +237,17 @@ Partial Public Class frmEnviroMonitor
     Private Sub lblWS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblTR.Click, lblRH.Click, lblTP.Click, lblWS.Click, lblBP.Click, lblDA.Click, lblWB.Click, lblDP.Click, lblRA.Click, lblAD.Click, lblAP.Click, lblAL.Click, lblHR.Click, lblHI.Click, lblWC.Click, lblMG.Click, lblAF.Click, lblHW.Click, lblCW.Click, lblTWL.Click, lblWBGT.Click
         Dim Lbl As System.Windows.Forms.Label = CType(sender, System.Windows.Forms.Label)
         Dim strID As String = Lbl.Name
-        Dim strName As String
         ' On some models a label shows a different series, so the trend graph is asked for that
         ' series instead. Model 4200 maps WS to AV. Model 4400 maps AP to MRT, AD to GT and RA to
         ' NWB. Other models keep the label name.
         Select Case mFilePriFix_t.modelNo
             Case 4200
-                strName = CStr(strID)
-                Select Case strName
+                Select Case strID
                     Case "lblWS"
                         strID = "lblAV"
                 End Select
             Case 4400
-                strName = CStr(strID)
-                Select Case strName
+                Select Case strID
                     Case "lblAP"
                         strID = "lblMRT"
                     Case "lblAD"

@@ -97,8 +97,6 @@ Partial Public Class frmEnviroMonitor
                         ElseIf (Int32.TryParse(lineTmp.Substring(idx + 1, idx1 - 1 - idx), mFilePriFix_t.bat) = False) Then
                             mFilePriFix_t.bat = -1
                         End If
-
-                        lineTmp = lineTmp.Replace(":", "")
                     End If
                 Next
 
@@ -188,10 +186,10 @@ Partial Public Class frmEnviroMonitor
                     Dim strTitle As String = ""
                     Dim strUnit As String = ""
                     Dim strLine As String = ""
-                    Dim lineTmp As String = "2000/1/1 00:00:00"
+                    Dim lineTmp As String
                     ' Device times are seconds counted from 2000/1/1 00:00:00. For example, 86400
                     ' gives 2000/01/02 00:00:00.
-                    dtmInfo = CType(lineTmp, DateTime)
+                    dtmInfo = CType("2000/1/1 00:00:00", DateTime)
                     Dim strData1 As String()
                     Dim idx1 As Integer
                     For Each lineTmp In lineData
@@ -408,7 +406,7 @@ Partial Public Class frmEnviroMonitor
                             Dim rows() As System.Data.DataRow
                             rows = (From row In DsWeatherData1.dtWeatherData Where row.dtm = dtmInfo Select row).ToArray()
                             Array.ForEach(rows, Sub(row As dsWeatherData.dtWeatherDataRow)
-                                                    Dim rowChrg = DsWeatherData1.dtWeatherData.FindBydtm(CType(row.dtm, DateTime))
+                                                    DsWeatherData1.dtWeatherData.FindBydtm(row.dtm)
                                                 End Sub)
 
                             Try
@@ -502,7 +500,6 @@ Partial Public Class frmEnviroMonitor
                 Dim lineData As String()
                 lineData = strData.Replace("> ", "").Split(vbCr)
                 Dim sbData As New StringBuilder()
-                Dim strLine As String
                 Dim strData1 As String()
                 Dim idx1 As Integer
                 Dim dtStart As DateTime

@@ -537,7 +537,7 @@ Public Class frmTrendGraph
                     chtTrend.Series(0).ShadowOffset = 5
                     chtTrend.Series(0).YValueMembers = strTitle
                 End If
-                Dim range As New clsRange("", 1.0F, 0.0F, 1.0F, 0.0F, 1.0F, 1.0F)
+                Dim range As clsRange = Nothing
                 ' TryGetValue returns the dictionary's own clsRange. Any field changed through
                 ' range, here or in the combo handlers, persists for that element across
                 ' selections.
@@ -597,10 +597,9 @@ Public Class frmTrendGraph
         '表示要素が変わっていれば手動または自動でレンジを設定する
         '（備考： YValueMembersメソッドを使用してデータを描画するためAutoIsMaximumが有効にならないので、
         '          縦軸は自動設定となる）
-        Dim range As clsRange
+        Dim range As clsRange = Nothing
         If ltvData.SelectedItems.Count > 0 Then
             mbolSetRangeByOperation = False                             'DropDownList変更によるレンジ再設定を防止する
-            range = New clsRange("", 1.0F, 0.0F, 1.0F, 0.0F, 1.0F, 1.0F)
             If mWd.arRange.TryGetValue(ltvData.SelectedItems(0).SubItems(0).Text, range) = True Then
                 If range.bolAuto = True Then
                     SetGraphRangeAuto()
@@ -832,7 +831,7 @@ Public Class frmTrendGraph
         End Try
     End Sub
     Private Sub cmbRange_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbRange.SelectedIndexChanged
-        Dim range As clsRange
+        Dim range As clsRange = Nothing
         If cmbRange.SelectedIndex = 1 AndAlso ltvData.SelectedItems.Count > 0 Then
             '手動に切り替えたとき
             ' 現在選択されているもの
@@ -848,7 +847,6 @@ Public Class frmTrendGraph
                 pnlRangeMax.Enabled = True
                 pnlRangeMin.Enabled = True
                 ' 選択されている要素のレンジを取得してコンボボックス設定
-                range = New clsRange("", 1.0F, 0.0F, 1.0F, 0.0F, 1.0F, 1.0F)
                 If mWd.arRange.TryGetValue(ltvData.SelectedItems(0).SubItems(0).Text, range) = True Then
                     mbolSetRangeByOperation = False
                     cmbMax.Items.Clear()
@@ -877,7 +875,7 @@ Public Class frmTrendGraph
             pnlRangeMax.Enabled = False
             pnlRangeMin.Enabled = False
             If ltvData.SelectedItems.Count > 0 Then
-                Dim range_auto As New clsRange("", 1.0F, 0.0F, 1.0F, 0.0F, 1.0F, 1.0F)
+                Dim range_auto As clsRange = Nothing
                 If mWd.arRange.TryGetValue(ltvData.SelectedItems(0).SubItems(0).Text, range_auto) Then
                     mbolSetRangeByOperation = False
                     cmbMax.Items.Clear()
@@ -982,7 +980,7 @@ Public Class frmTrendGraph
         ' 手動設定に対するDropDown操作
         If cmbRange.SelectedIndex = 1 Then
             If ltvData.SelectedItems.Count > 0 Then
-                Dim range As New clsRange("", 1.0F, 0.0F, 1.0F, 0.0F, 1.0F, 1.0F)
+                Dim range As clsRange = Nothing
                 If mWd.arRange.TryGetValue(ltvData.SelectedItems(0).SubItems(0).Text, range) Then
                     If mbolSetRangeByOperation Then
                         ' 範囲を超えない
@@ -1014,7 +1012,7 @@ Public Class frmTrendGraph
     Private Sub cmbMin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMin.SelectedIndexChanged
         ' 手動設定に対するDropDown操作
         If ltvData.SelectedItems.Count > 0 Then
-            Dim range As New clsRange("", 1.0F, 0.0F, 1.0F, 0.0F, 1.0F, 1.0F)
+            Dim range As clsRange = Nothing
             If mWd.arRange.TryGetValue(ltvData.SelectedItems(0).SubItems(0).Text, range) Then
                 If cmbRange.SelectedIndex = 1 Then
                     If mbolSetRangeByOperation Then
@@ -1045,7 +1043,7 @@ Public Class frmTrendGraph
         Dim yval_min As Single = 0
         Dim bolSetMax As Boolean = False
         If ltvData.SelectedItems.Count > 0 Then
-            Dim range As New clsRange("", 1.0F, 0.0F, 1.0F, 0.0F, 1.0F, 1.0F)
+            Dim range As clsRange = Nothing
             If mWd.arRange.TryGetValue(ltvData.SelectedItems(0).SubItems(0).Text, range) Then
                 ' レンジとスペーシングの下限上限を手動設定
                 yval_max = range.sngMax
