@@ -119,10 +119,10 @@ Partial Public Class frmEnviroMonitor
     ''' </summary>
     Private Function Dt2Dtf(ByVal strDt As String) As String
         Dim strRet As String = ""
-        Dim lngDtSince As Integer
-        If Integer.TryParse(strDt, lngDtSince) Then
+        Dim intDtSince As Integer
+        If Integer.TryParse(strDt, intDtSince) Then
             Dim dt As DateTime = CDate("2000/1/1 00:00:00")
-            dt = dt.AddSeconds(lngDtSince)
+            dt = dt.AddSeconds(intDtSince)
             strRet = dt.ToString("yyyy/MM/dd HH:mm:ss")
         End If
         Return strRet
@@ -234,7 +234,7 @@ Partial Public Class frmEnviroMonitor
         ' Every "lbl" is removed, so "lblWS" selects "WS". The graph button passes "".
         mfrmGraph.SelectElement(strID.Replace("lbl", ""))
     End Sub
-    Private Sub lblWS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblTR.Click, lblRH.Click, lblTP.Click, lblWS.Click, lblBP.Click, lblDA.Click, lblWB.Click, lblDP.Click, lblRA.Click, lblAD.Click, lblAP.Click, lblAL.Click, lblHR.Click, lblHI.Click, lblWC.Click, lblMG.Click, lblAF.Click, lblHW.Click, lblCW.Click, lblTWL.Click, lblWBGT.Click
+    Private Sub lblElement_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblTR.Click, lblRH.Click, lblTP.Click, lblWS.Click, lblBP.Click, lblDA.Click, lblWB.Click, lblDP.Click, lblRA.Click, lblAD.Click, lblAP.Click, lblAL.Click, lblHR.Click, lblHI.Click, lblWC.Click, lblMG.Click, lblAF.Click, lblHW.Click, lblCW.Click, lblTWL.Click, lblWBGT.Click
         Dim Lbl As System.Windows.Forms.Label = CType(sender, System.Windows.Forms.Label)
         Dim strID As String = Lbl.Name
         ' On some models a label shows a different series, so the trend graph is asked for that

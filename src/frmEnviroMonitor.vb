@@ -159,7 +159,7 @@ Partial Public Class frmEnviroMonitor
     Dim mstrULK As Object() = {"<UNLOCK_KEY_PLACEHOLDER>"}
     Dim mstrULKout As String = ""
 
-#Region ""
+#Region "GPS"
     Dim mqueRecvData As New Queue(Of String)
     Dim msbRecvData As New Text.StringBuilder(32767)
     ''' <summary>

@@ -11,7 +11,7 @@ Public NotInheritable Class frmPritatia
     ''' Version.Text serves as the format string, so its designer text must keep {0} and {1:00};
     ''' version 2.5 shows as 2.05.
     ''' </summary>
-    Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPritatia_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'アセンブリ情報を表示するようにオンライン設定します。
         '各設定を変更するには、プロジェクト プロパティの [アセンブリ情報] ダイアログ ([アプリケーション] タブ内にある) で、

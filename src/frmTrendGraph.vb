@@ -954,22 +954,22 @@ Public Class frmTrendGraph
     ''' chart.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim idx_str As Integer = -1
+        Dim idx As Integer = -1
         Dim i As Integer
         For i = 0 To ltvData.Items.Count - 1
             If ltvData.Items(i).Selected Then
-                idx_str = i
+                idx = i
                 Exit For
             End If
         Next
-        If idx_str < 0 Then
+        If idx < 0 Then
             Exit Sub
-        ElseIf ltvData.Items.Count > idx_str + 1 Then
-            idx_str += 1
+        ElseIf ltvData.Items.Count > idx + 1 Then
+            idx += 1
         Else
-            idx_str = 0
+            idx = 0
         End If
-        ltvData.Items(idx_str).Selected = True
+        ltvData.Items(idx).Selected = True
     End Sub
     ''' <summary>
     ''' Acts only in fixed mode. While mbolSetRangeByOperation is False the stored values are left
