@@ -200,8 +200,8 @@ Partial Public Class frmEnviroMonitor
                                 strTitle = "DATE,TIME," & lineTmp & ",Flg/PT,NOS,Lati.,Long.,Alti." & vbCrLf
                             ElseIf (strData1(0).Trim().ToUpper() = "S") Then
                                 strUnit = "ymd,hms," & lineTmp & ",0/1,num,deg,deg,m" & vbCrLf
-                                ' These are the same replacements made at 216 and 450, so saved
-                                ' files and the display show the same unit text.
+                                ' These are the same replacements made for mstrCsvUnit and the
+                                ' download, so saved files and the display show the same unit text.
                                 strUnit = strUnit.Replace("?C", "℃").Replace("?F", "ﾟF").Replace("m?", "㎥")
                             ElseIf (Int32.TryParse(strData1(0), idx1) = True) Then
                                 ' A setting of 0 uses the device's clock. Any other value stamps
@@ -214,8 +214,8 @@ Partial Public Class frmEnviroMonitor
                                 strLine = dtmInfo.ToString("yyyy/MM/dd,HH:mm:ss,")
 
                                 ' The GPS columns must stay in the same order as the extra titles
-                                ' and units added at 172 and 174. Altitude is left-padded to 6
-                                ' characters.
+                                ' and units added to the DT and S lines. Altitude is left-padded
+                                ' to 6 characters.
                                 strLine &= lineTmp & "," & mGPSFlag.ToString() & "," & mGPSNumOfSat & "," & mGPSLat_deg & "," & mGPSLong_deg & "," & mGPSAlt_prev.PadLeft(6, " ") & vbCrLf
                             End If
                         End If
@@ -298,7 +298,7 @@ Partial Public Class frmEnviroMonitor
                                 Case "AV"
                                     SetRealValue(mstrCsvValue(idx), mData.sngAV)
                                     ' AddWS takes dtmInfo as it stands. If DT comes after AV in
-                                    ' the row, the time used is the one left by the loop at 167.
+                                    ' the row, the time used is the one left by the line loop above.
                                     mData.AddWS(dtmInfo, mData.sngAV)
                                 Case "AF"
                                     SetRealValue(mstrCsvValue(idx), mData.sngAF)
@@ -558,7 +558,8 @@ Partial Public Class frmEnviroMonitor
 
                 Me.txtDownload.Text = "【" & strResult & "　" & DateTime.Now.ToString("yyyy/MM/dd HH:mm:ss") & "】" & vbCrLf & "機種=" & mFilePriFix_t.model & "    シリアル番号=" & mFilePriFix_t.serialno & vbCrLf & "データ記録期間：" & dtStart.ToString("yyyy/MM/dd HH:mm:ss") & " ～ " & dtEnd.ToString("yyyy/MM/dd HH:mm:ss") & vbCrLf & "保存フォルダ　：" & mstrStorePath & "\data\" & vbCrLf & "ファイル名　　：" & filename
                 Me.btnDownload.Enabled = True
-                ' The maximum changed for the download at 130 is put back to the poll interval.
+                ' The maximum changed for the download in the id reply is put back to the
+                ' poll interval.
                 Me.pgbData.Maximum = mintPollInterval
                 Me.Cursor = Cursors.Default
 
