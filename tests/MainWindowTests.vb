@@ -174,7 +174,9 @@ Public Class MainWindowTests
                 Using bmp As New Bitmap(frm.picWd.Width, frm.picWd.Height)
                     frm.picWd.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
                     Dim a As Double = (tr - 90) * Math.PI / 180
-                    Dim inside As Color = bmp.GetPixel(CInt(bmp.Width / 2 + 28 * Math.Cos(a)), CInt(bmp.Height / 2 + 28 * Math.Sin(a)))
+                    ' Sample 5 degrees off the heading, away from the nearest gray edge line.
+                    Dim b As Double = (tr - 90 + If(tr Mod 22.5 < 11.25, 5, -5)) * Math.PI / 180
+                    Dim inside As Color = bmp.GetPixel(CInt(bmp.Width / 2 + 28 * Math.Cos(b)), CInt(bmp.Height / 2 + 28 * Math.Sin(b)))
                     Dim opposite As Color = bmp.GetPixel(CInt(bmp.Width / 2 - 28 * Math.Cos(a)), CInt(bmp.Height / 2 - 28 * Math.Sin(a)))
                     Assert.Equal(Color.Crimson.ToArgb(), inside.ToArgb())
                     Assert.NotEqual(Color.Crimson.ToArgb(), opposite.ToArgb())
